@@ -628,8 +628,21 @@ Public Class Form1
     End Sub
 
     Private Sub GuidaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GuidaToolStripMenuItem.Click
-
-
+        MsgBox("P" & vbTab & "Play" & vbCrLf &
+               "Frecce" & vbTab & "Sposta le caselle (in Rivedi: ← → scorrono la partita)" & vbCrLf &
+               "Z" & vbTab & "Indietro di un passo" & vbCrLf &
+               "0" & vbTab & "Resetta" & vbCrLf &
+               "Esc, F4" & vbTab & "Esci" & vbCrLf &
+               "+  -" & vbTab & "Passi per mossa (1 - 8)" & vbCrLf &
+               "1 - 8" & vbTab & "Set di immagini (anche la rotella del mouse)" & vbCrLf &
+               "V" & vbTab & "Mostra il set di immagini" & vbCrLf &
+               "A" & vbTab & "Animazione On/Off" & vbCrLf &
+               "H  J  K" & vbTab & "Animazione 1, 2, 3" & vbCrLf &
+               "S" & vbTab & "Audio On/Off" & vbCrLf &
+               "R" & vbTab & "Registra Partita On/Off" & vbCrLf &
+               "F10" & vbTab & "Hall Of Fame" & vbCrLf &
+               "F12" & vbTab & "Credits" & vbCrLf &
+               "F1" & vbTab & "Guida", MsgBoxStyle.Information, "Guida")
     End Sub
 
     ''' <summary>
