@@ -511,10 +511,10 @@ Public Class Form1
 
         HScrollBar1.Visible = False
         TSLabel_Stato.Text = "Stato: Punteggio " & Punteggio & "   Mosse " & mosse
-        ' Either writer may still be Nothing here. The exception is ignored.
+        ' Either writer may still be Nothing here, so each is closed only if it was opened.
         Try
-            SequenzeInFile.Close()
-            Concatena_Sequenza.Close()
+            SequenzeInFile?.Close()
+            Concatena_Sequenza?.Close()
 
         Catch ex As Exception
             'nome gioco non ancora definito?
@@ -617,10 +617,10 @@ Public Class Form1
     End Sub
 
     Private Sub AnimazioneOnoffToolStrip_Click(sender As Object, e As EventArgs) Handles AnimazioneOnoffToolStrip.Click
+        ButtAnimazione_Click(sender, e)
         Animazione1ToolStrip.Enabled = AnimazioneOnoffToolStrip.Checked
         Animazione2ToolStrip.Enabled = AnimazioneOnoffToolStrip.Checked
         Animazione3ToolStrip.Enabled = AnimazioneOnoffToolStrip.Checked
-        ButtAnimazione_Click(sender, e)
     End Sub
 
     Private Sub AudioOnOffToolStrip_Click(sender As Object, e As EventArgs) Handles AudioOnOffToolStrip.Click
@@ -1948,7 +1948,7 @@ Public Class Form1
                 Exit Sub
             End If
 
-            Dim arrRep As String() = Testo.Split("\")
+            Dim arrRep As String() = Testo.Split("\"c, "/"c)
             TextBox_Nome.Text = arrRep(arrRep.Length - 1).ToString.Trim
 
             ' The text after the last newline is an empty piece. Length - 2 is therefore the index
