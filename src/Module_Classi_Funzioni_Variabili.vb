@@ -84,7 +84,7 @@ Public Class Classifica_2048
     Public Sub Aggiorna_DB_Classifica(ByVal Dati As Dictionary(Of String, String()))
         For Each elem As KeyValuePair(Of String, String()) In Dati
             Db_Classifica2048(elem.Key) = elem.Value
-            Indx_classifica = Math.Max(Indx_classifica, CInt(elem.Key))
+            Indx_classifica = CInt(elem.Key)
         Next
         QTED = Db_Classifica2048.Count
     End Sub
