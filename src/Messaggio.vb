@@ -1,7 +1,6 @@
 Public Class Messaggio
 
     Private Sub Butt_Si_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_Si.Click
-        My.Settings.Save()
         ' Form1 cancels every ordinary close, so the program is ended here.
         End
     End Sub
