@@ -4,6 +4,8 @@ Public Class LoginForm1
         ' Before the first name is given, the name already there is the one in the name box.
         If Giocatore = "" Then Giocatore = Form1.TextBox_Nome.Text
         UsernameTextBox.Text = Giocatore
+        ' Form1 shows the dialog from its Load, before Mono maps its window: map it now, behind the dialog.
+        If Me.Modal Then Form1.Visible = False : Form1.Visible = True
     End Sub
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
