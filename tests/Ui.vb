@@ -8,7 +8,8 @@ Imports _2048_the_game
 
 ''' <summary>
 ''' Runs every test step on one thread, where the game's default form instances live, as they do
-''' in the program. The Hall of Fame tables go to a new folder of this run.
+''' in the program. The Hall of Fame tables and, under Mono, the user's settings go to a new
+''' folder of this run.
 ''' </summary>
 Friend Module Ui
     Private ReadOnly Coda As New BlockingCollection(Of Action)
@@ -19,6 +20,7 @@ Friend Module Ui
             If Filo Is Nothing Then
                 IO.Directory.SetCurrentDirectory(IO.Directory.CreateDirectory(
                     IO.Path.Combine(IO.Path.GetTempPath(), "2048_" & Guid.NewGuid().ToString("N"))).FullName)
+                Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Directory.GetCurrentDirectory())
                 Filo = New Thread(Sub()
                                       For Each a As Action In Coda.GetConsumingEnumerable()
                                           a()
