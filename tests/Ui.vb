@@ -73,6 +73,24 @@ Friend Module Ui
         Return f
     End Function
 
+    ''' <summary>
+    ''' Runs a step with the sound on, as the game starts, from the folder its build fills, where it
+    ''' finds its sounds as when started from there. Fails where the named sound, which the step
+    ''' plays, cannot be loaded there: that error would end the game on the thread that plays it.
+    ''' </summary>
+    Friend Sub ConSuono(ByVal f As Form1, ByVal suono As String, ByVal azione As Action)
+        Dim cartella = IO.Directory.GetCurrentDirectory()
+        IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+        f.Audio_On = True
+        Try
+            azione()
+            CType(GetType(Form1).GetField(suono, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Media.SoundPlayer).Load()
+        Finally
+            f.Audio_On = False
+            IO.Directory.SetCurrentDirectory(cartella)
+        End Try
+    End Sub
+
     ''' <summary>A key reaches the main window only while it is enabled, as from a keyboard.</summary>
     Friend Sub Premi(ByVal tasto As Keys)
         Dim f As Form1 = Gioco()
