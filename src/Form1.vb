@@ -356,8 +356,8 @@ Public Class Form1
     End Sub
 
     Public Sub Back1PassoToolStrip_Click(sender As Object, e As EventArgs) Handles Back1PassoToolStrip.Click
-        ' Undo is refused before a game starts, in Errato (4) and in Rivedi (5).
-        If Stato_eventi = Stato.Azzerato Or Stato_eventi = 4 Or Stato_eventi = 5 Then Exit Sub
+        ' Undo is refused before a game starts, before its first move, right after an undo (4) and in Rivedi (5).
+        If Stato_eventi = Stato.Azzerato Or Stato_eventi = 4 Or Stato_eventi = 5 Or mosse = 0 Then Exit Sub
         ' Each undo consumes one Back_Bonus. At zero nothing happens.
         If Back_Bonus < 1 Then Exit Sub
         Back_Bonus -= 1
@@ -1869,6 +1869,7 @@ Public Class Form1
 
                 Try
                     SequenzeInFile.WriteLine(Sq & Now.ToString & ";" & cAni & ";" & Punteggio)
+                    SequenzeInFile.Flush()
                 Catch ex As Exception
                     ' After a write error the writer is closed, so later lines of this game are
                     ' not written.
@@ -1886,6 +1887,7 @@ Public Class Form1
 
                 Try
                     Concatena_Sequenza.WriteLine(Sq & Now.ToString & ";" & cAni & ";" & Punteggio)
+                    Concatena_Sequenza.Flush()
                 Catch ex As Exception
                     Concatena_Sequenza.Close()
                 End Try
