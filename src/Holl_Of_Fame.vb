@@ -17,8 +17,9 @@ Public Class Holl_Of_Fame
     Private Sub FrmHallOfFame_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim PrimoColor As Color = Color.Blue
         Dim Sec_Color As Color = Color.Red
-        Dim TailredBrush = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), PrimoColor, Sec_Color)
-        e.Graphics.FillRectangle(TailredBrush, 0, 0, Me.Width, Me.Height)
+        Using TailredBrush = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), PrimoColor, Sec_Color)
+            e.Graphics.FillRectangle(TailredBrush, 0, 0, Me.Width, Me.Height)
+        End Using
     End Sub
     Public Function Nome_Difficoltà(ByRef ld As Short) As String
         Dim Str_D As String = "Difficoltà_Facile"
@@ -64,8 +65,14 @@ Public Class Holl_Of_Fame
         If File.Exists(percorsofile) Then
             Dim stream As Stream = File.OpenRead(percorsofile)
             Dim Deserializzatore As New BinaryFormatter()
-            myStremObjet_Classif = Deserializzatore.Deserialize(stream)
-            stream.Close()
+            ' A file that cannot be read leaves the new empty table loaded above.
+            Try
+                myStremObjet_Classif = Deserializzatore.Deserialize(stream)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Finally
+                stream.Close()
+            End Try
         Else
             Dim stream As Stream = File.Create(percorsofile)
             Dim serializzatore As New BinaryFormatter()
