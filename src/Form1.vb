@@ -45,7 +45,7 @@ Public Class Form1
     Public Potenze_del_2() As Integer = {2, 4, 8, 16, 32, 64, 128, 256, 512,
                                          1024, 2048, 4096, 8192, 16384}
     ''' <summary>
-    ''' Holds Stato values. Some code tests the numbers directly: 1 is Avviato, 4 Errato, 5 Rivedi.
+    ''' Holds Stato values.
     ''' </summary>
     Public Stato_eventi As Integer
     Public Punteggio As Integer
@@ -212,7 +212,7 @@ Public Class Form1
         '  comandi avanzati:  
         If InMovimento Then Exit Sub
         ' In Rivedi, Up and Down do nothing. Only Left and Right browse the replay.
-        If Stato_eventi = 5 Then Exit Sub
+        If Stato_eventi = Stato.Rivedi Then Exit Sub
 
         Move_U = Consenso_Mosse(Matrice4x4, "U")    ' verifica consenso Qualsiasi Mossa
 
@@ -222,8 +222,8 @@ Public Class Form1
             Copia_Matrice2048(Matrice4x4, Matrice_Back1)  ' memorizza passo precedente solo x Back1Step
             ' The saved flag is restored by undo together with the board.
             Scambio_ok_Back = Scambio_ok
-            ' 1 is Stato.Avviato. It also re-enables undo after a previous undo set Back1Passo.
-            Stato_eventi = 1   ' la memoria è carica per almeno una mossa
+            ' It also re-enables undo after a previous undo set Back1Passo.
+            Stato_eventi = Stato.Avviato   ' la memoria è carica per almeno una mossa
             ' Win stops the clock in Timer1_Tick. The next allowed move clears it and restarts the
             ' timer.
             If Win Then
@@ -252,13 +252,13 @@ Public Class Form1
     Private Sub But_Down_Click(sender As Object, e As EventArgs) Handles But_Down.Click
         '  comandi avanzati:  
         If InMovimento Then Exit Sub
-        If Stato_eventi = 5 Then Exit Sub
+        If Stato_eventi = Stato.Rivedi Then Exit Sub
         Move_D = Consenso_Mosse(Matrice4x4, "D")    ' verifica consenso Qualsiasi Mossa
 
         If Move_D Then
             Copia_Matrice2048(Matrice4x4, Matrice_Back1)        ' memorizza passo precedente solo x Back1Step
             Scambio_ok_Back = Scambio_ok
-            Stato_eventi = 1   ' la memoria è carica per almeno una mossa
+            Stato_eventi = Stato.Avviato   ' la memoria è carica per almeno una mossa
             If Win Then
                 Timer1.Enabled = True
                 Win = False
@@ -282,9 +282,9 @@ Public Class Form1
     Private Sub But_R_Click(sender As Object, e As EventArgs) Handles But_R.Click
         '  comandi avanzati: 
         If InMovimento Then Exit Sub
-        ' 5 is Stato.Rivedi. Here Right steps forward one recorded line, clamped to the scroll bar
+        ' In Rivedi, Right steps forward one recorded line, clamped to the scroll bar
         ' maximum.
-        If Stato_eventi = 5 Then
+        If Stato_eventi = Stato.Rivedi Then
             mosse += 1
             If mosse > HScrollBar1.Maximum Then mosse = HScrollBar1.Maximum
             Scorre_Matrice(mosse, AnimazioneOnoffToolStrip.Checked)
@@ -297,7 +297,7 @@ Public Class Form1
         If Move_R Then
             Copia_Matrice2048(Matrice4x4, Matrice_Back1)  ' memorizza passo precedente solo x Back1Step
             Scambio_ok_Back = Scambio_ok
-            Stato_eventi = 1   ' la memoria è carica per almeno una mossa
+            Stato_eventi = Stato.Avviato   ' la memoria è carica per almeno una mossa
             If Win Then
                 Timer1.Enabled = True
                 Win = False
@@ -322,7 +322,7 @@ Public Class Form1
         '  comandi avanzati:  
         If InMovimento Then Exit Sub
         ' In Rivedi, Left steps back one recorded line. The position never goes below 0.
-        If Stato_eventi = 5 Then
+        If Stato_eventi = Stato.Rivedi Then
             mosse -= 1
             If mosse < 1 Then mosse = 0
             Scorre_Matrice(mosse, AnimazioneOnoffToolStrip.Checked)
@@ -334,7 +334,7 @@ Public Class Form1
         If Move_L Then
             Copia_Matrice2048(Matrice4x4, Matrice_Back1)  ' memorizza passo precedente solo x Back1Step
             Scambio_ok_Back = Scambio_ok
-            Stato_eventi = 1   ' la memoria è carica per almeno una mossa
+            Stato_eventi = Stato.Avviato   ' la memoria è carica per almeno una mossa
             If Win Then
                 Timer1.Enabled = True
                 Win = False
@@ -356,8 +356,8 @@ Public Class Form1
     End Sub
 
     Public Sub Back1PassoToolStrip_Click(sender As Object, e As EventArgs) Handles Back1PassoToolStrip.Click
-        ' Undo is refused before a game starts, before its first move, right after an undo (4) and in Rivedi (5).
-        If Stato_eventi = Stato.Azzerato Or Stato_eventi = 4 Or Stato_eventi = 5 Or mosse = 0 Then Exit Sub
+        ' Undo is refused before a game starts, before its first move, right after an undo and in Rivedi.
+        If Stato_eventi = Stato.Azzerato Or Stato_eventi = Stato.Back1Passo Or Stato_eventi = Stato.Rivedi Or mosse = 0 Then Exit Sub
         ' Each undo consumes one Back_Bonus. At zero nothing happens.
         If Back_Bonus < 1 Then Exit Sub
         Back_Bonus -= 1
@@ -649,7 +649,7 @@ Public Class Form1
     ''' Ignored while a game is running.
     ''' </summary>
     Private Sub AvviaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AvviaToolStripMenuItem.Click
-        If Stato_eventi = 1 Then Exit Sub
+        If Stato_eventi = Stato.Avviato Then Exit Sub
         Call Avvia_Click(sender, e)
     End Sub
 
