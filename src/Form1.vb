@@ -1212,10 +1212,10 @@ Public Class Form1
 
     Public Function Rand_2_4() As Integer              ' quale nuovo valore da inserire
         Dim rnd As New Random
-        Dim colors() As Integer = opz_Scelta.ToArray()  '  il nuovo valore é in funzione delle opzioni scelte
+        '  il nuovo valore é in funzione delle opzioni scelte
         ' Picks uniformly from opz_Scelta, so a value listed twice comes up twice as often. The
         ' list must hold at least one value.
-        Return colors(rnd.Next(0, colors.Length))
+        Return opz_Scelta(rnd.Next(0, opz_Scelta.Count))
 
     End Function
 
@@ -1225,7 +1225,7 @@ Public Class Form1
     Private Sub Controlla_Punteggio()
         If Concatena Then Exit Sub
         ' A record needs a strictly higher score. A tie keeps the saved record.
-        If Punteggio - CInt(My.Settings.Record) > 0 Then
+        If Punteggio - My.Settings.Record > 0 Then
             Giocatore = TextBox_Nome.Text
             My.Settings.Record = Punteggio
             My.Settings.Mosse_Rec = mosse
@@ -1414,8 +1414,7 @@ Public Class Form1
         Dim cellaAnimata As Integer
 
         For index As Integer = 1 To 16    '          cerca la cella corrispondente nella picturebox1matrice
-            Dim Testo As String = ""
-            Testo = Mat4x4Pict_2040(index).Tag     '  la Tag identifica le celle junstamente con Testo1 e Testo2
+            Dim Testo As String = Mat4x4Pict_2040(index).Tag     '  la Tag identifica le celle junstamente con Testo1 e Testo2
             ' The outer variable holds the row, so Formatta has the "row-column" shape of the cell
             ' Tag and of Indx_Nuovo_Val.
             For C As Integer = 1 To 4
@@ -1606,9 +1605,7 @@ Public Class Form1
                 Using g As Graphics = Graphics.FromImage(Bmp)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
                     g.SmoothingMode = Drawing.Drawing2D.SmoothingMode.AntiAlias
-                    ' (L + 1) is turned to text and then raised as a power of 2, so L = 9 gives
-                    ' 1024.
-                    Dim Testo As String = (2 ^ (L + 1).ToString)
+                    Dim Testo As String = (2 ^ (L + 1)).ToString
                     ' Colour components reach 150, 150, 255 at L = 15, inside the 0 to 255 range.
                     pt2 = New System.Drawing.SolidBrush(Drawing.Color.FromArgb(255, 10 * L, (L * 10), 17 * L))
 
@@ -1619,11 +1616,11 @@ Public Class Form1
                     ' Numbers are drawn only from 1024 up. Lower tiles show the polygon alone.
                     If L < 13 And L > 8 Then
                         Using f1 As New Font("Arial", 22, FontStyle.Bold)
-                            g.DrawString((2 ^ (L + 1).ToString), f1, Brushes.White, New PointF(5.0F, 26))
+                            g.DrawString(Testo, f1, Brushes.White, New PointF(5.0F, 26))
                         End Using
                     ElseIf L > 12 Then
                         Using f1 As New Font("Arial", 19, FontStyle.Bold)         '    posizione
-                            g.DrawString((2 ^ (L + 1).ToString), f1, Brushes.Black, New PointF(3.0F, 28))
+                            g.DrawString(Testo, f1, Brushes.Black, New PointF(3.0F, 28))
                         End Using
                     End If
                 End Using
@@ -1934,7 +1931,7 @@ Public Class Form1
             Me.Text = ".... " & Testo.Substring(Len(Testo) - t)
 
             Dim SR = New StreamReader(Testo)
-            RigaLetta = SR.ReadToEnd.Split(Environment.NewLine).ToArray
+            RigaLetta = SR.ReadToEnd.Split(Environment.NewLine)
             SR.Close()
             ' A file that yields fewer than two pieces has no complete line and is rejected.
             If RigaLetta.Length < 2 Then
@@ -1951,7 +1948,7 @@ Public Class Form1
             End If
 
             Dim arrRep As String() = Testo.Split("\"c, "/"c)
-            TextBox_Nome.Text = arrRep(arrRep.Length - 1).ToString.Trim
+            TextBox_Nome.Text = arrRep(arrRep.Length - 1).Trim
 
             ' The text after the last newline is an empty piece. Length - 2 is therefore the index
             ' of the last recorded line: 10 lines give 11 pieces and a maximum of 9.
@@ -1960,11 +1957,11 @@ Public Class Form1
             HScrollBar1.Value = 0
             HScrollBar1.Visible = True
 
-            Dim arrMatrice() As String = RigaLetta(mosse).Split(";").ToArray
+            Dim arrMatrice() As String = RigaLetta(mosse).Split(";")
             For j As Integer = 0 To 15
                 ' Field j maps to row j \ 4 and column j Mod 4, plus one each. j = 6 lands on cell
                 ' (2, 3).
-                Dim Riga As Int16 = Convert.ToInt16(Math.Ceiling(j \ 4))
+                Dim Riga As Int16 = j \ 4
                 Dim Colonna As Int16 = j Mod 4
                 Matrice4x4(Riga + 1, Colonna + 1) = arrMatrice(j)
                 If arrMatrice(j) > Max_Potenza_Raggiunta Then Max_Potenza_Raggiunta = arrMatrice(j)
@@ -2013,11 +2010,11 @@ Public Class Form1
         If RigaLetta Is Nothing Then Exit Sub
         mosse = pos
         HScrollBar1.Value = mosse
-        Dim arrMatrice() As String = RigaLetta(mosse).Split(";").ToArray
+        Dim arrMatrice() As String = RigaLetta(mosse).Split(";")
         For j As Integer = 0 To 15
             ' Same field-to-cell mapping as in ButtRivedi_Click: j \ 4 gives the row, j Mod 4 the
             ' column.
-            Matrice4x4(Math.Ceiling(j \ 4) + 1, (j Mod 4) + 1) = arrMatrice(j)
+            Matrice4x4(j \ 4 + 1, j Mod 4 + 1) = arrMatrice(j)
             If arrMatrice(j) > P_max Then P_max = arrMatrice(j)
         Next
         ' The preview shows the highest tile of the shown line, not of the whole game.

@@ -4,7 +4,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
 
 
 Public Class Holl_Of_Fame
-    Friend Nome_Giocatore As String = Giocatore.ToString.Trim()
+    Friend Nome_Giocatore As String = Giocatore.Trim()
     Friend Data_ora As String = Date.Now.ToString.Trim()
     Friend LIV_DIFF As Short = Livello_Diff
     Public Dati_Record() As String = {"Data/Ora", "Nome", "Punteggio", "Max_Valore", "Mosse", "Tempo"}
@@ -114,7 +114,7 @@ Public Class Holl_Of_Fame
 
                 End With
             Catch ex As Exception
-                MsgBox(ex.Message.ToString() + " Tutto OK ", MsgBoxStyle.Information)
+                MsgBox(ex.Message + " Tutto OK ", MsgBoxStyle.Information)
             End Try
 
         End If
@@ -134,7 +134,7 @@ Public Class Holl_Of_Fame
         End If
         Dim idn As Integer = myStremObjet_Classif.Indx_classifica + 1
         myStremObjet_Classif.Aggiorna_DB_Classifica(Fun_immeti_dati(idn))
-        myStremObjet_Classif.Data_Ora_Record_Aggiornamento = Data_ora.ToString()
+        myStremObjet_Classif.Data_Ora_Record_Aggiornamento = Data_ora
         myStremObjet_Classif.Nome_Utente = Nome_Giocatore
     End Sub
     Public Sub Salva_Tabella_Classifica()
