@@ -31,7 +31,7 @@ Public Class Form1
     ''' <summary>
     ''' Empty until CreaSchema4X4Classic2048 sizes it to 0..16.
     ''' </summary>
-    Public Mat4x4Pict_2040(-1) As PictureBox
+    Public Mat4x4Pict_2048(-1) As PictureBox
     ''' <summary>
     ''' Indices run 0 to 4 but only 1 to 4 are used. An empty cell holds 1, not 0, and every check
     ''' in this class relies on that.
@@ -684,7 +684,7 @@ Public Class Form1
         My.Settings.Save()
         Crea_Simboli(TipoGrafica)
         For i As Integer = 1 To 16
-            Mat4x4Pict_2040(i).BackColor = Scelta_Colori(TipoGrafica)
+            Mat4x4Pict_2048(i).BackColor = Scelta_Colori(TipoGrafica)
         Next
         Call Visualizza_Immagine_Celle2048(Matrice4x4)
         InMovimento = False
@@ -1274,7 +1274,7 @@ Public Class Form1
     ''' </summary>
     Public Sub CreaSchema4X4Classic2048()
         Panel1.Controls.Clear() ' elimina schema sul pannello1 tutti i controlli
-        ReDim Mat4x4Pict_2040(16)
+        ReDim Mat4x4Pict_2048(16)
 
         Dim px As Integer
         Dim py As Integer = 12
@@ -1285,20 +1285,20 @@ Public Class Form1
             px = 13
             For C As Integer = 1 To 4
                 index = index + 1
-                Mat4x4Pict_2040(index) = New PictureBox
-                Mat4x4Pict_2040(index).AutoSize = False
-                Mat4x4Pict_2040(index).Font = New System.Drawing.Font("Arial", 12, System.Drawing.FontStyle.Bold)
-                Mat4x4Pict_2040(index).Size = New Size(Dimension, Dimension)
-                Mat4x4Pict_2040(index).Location = New Point(px, py)
-                Mat4x4Pict_2040(index).BackColor = Scelta_Colori(TipoGrafica)
-                Mat4x4Pict_2040(index).ForeColor = Color.Maroon
-                Mat4x4Pict_2040(index).Name = "Cella_" & L.ToString & "-" & C.ToString
-                Mat4x4Pict_2040(index).Text = C.ToString
+                Mat4x4Pict_2048(index) = New PictureBox
+                Mat4x4Pict_2048(index).AutoSize = False
+                Mat4x4Pict_2048(index).Font = New System.Drawing.Font("Arial", 12, System.Drawing.FontStyle.Bold)
+                Mat4x4Pict_2048(index).Size = New Size(Dimension, Dimension)
+                Mat4x4Pict_2048(index).Location = New Point(px, py)
+                Mat4x4Pict_2048(index).BackColor = Scelta_Colori(TipoGrafica)
+                Mat4x4Pict_2048(index).ForeColor = Color.Maroon
+                Mat4x4Pict_2048(index).Name = "Cella_" & L.ToString & "-" & C.ToString
+                Mat4x4Pict_2048(index).Text = C.ToString
                 ' The Tag "row-column" is the key Visualizza_Immagine_Celle2048 uses to pair a box
                 ' with a board cell.
-                Mat4x4Pict_2040(index).Tag = L.ToString & "-" & C.ToString
-                Mat4x4Pict_2040(index).BackgroundImageLayout = ImageLayout.Center
-                Panel1.Controls.Add(Mat4x4Pict_2040(index))
+                Mat4x4Pict_2048(index).Tag = L.ToString & "-" & C.ToString
+                Mat4x4Pict_2048(index).BackgroundImageLayout = ImageLayout.Center
+                Panel1.Controls.Add(Mat4x4Pict_2048(index))
                 ' Each step is 84 pixels plus a 2-pixel gap. Cell (4, 4) sits at x = 13 + 3 * 86 =
                 ' 271, so its right edge is 355, inside the 369-pixel Panel1.
                 px = px + (Dimension + 2)
@@ -1414,7 +1414,7 @@ Public Class Form1
         Dim cellaAnimata As Integer
 
         For index As Integer = 1 To 16    '          cerca la cella corrispondente nella picturebox1matrice
-            Dim Testo As String = Mat4x4Pict_2040(index).Tag     '  la Tag identifica le celle junstamente con Testo1 e Testo2
+            Dim Testo As String = Mat4x4Pict_2048(index).Tag     '  la Tag identifica le celle junstamente con Testo1 e Testo2
             ' The outer variable holds the row, so Formatta has the "row-column" shape of the cell
             ' Tag and of Indx_Nuovo_Val.
             For C As Integer = 1 To 4
@@ -1422,9 +1422,9 @@ Public Class Form1
                     Dim Formatta As String = C & "-" & R
                     If Formatta = Testo Then
                         If Matr2048(C, R) = 1 Then
-                            Mat4x4Pict_2040(index).Image = Nothing      '  se zero lacasella viene svuotata
+                            Mat4x4Pict_2048(index).Image = Nothing      '  se zero lacasella viene svuotata
                         Else
-                            Mat4x4Pict_2040(index).Image = ImageList1.Images(CInt(Math.Log(Matr2048(C, R), 2)) - 1)
+                            Mat4x4Pict_2048(index).Image = ImageList1.Images(CInt(Math.Log(Matr2048(C, R), 2)) - 1)
                             ' Marks the cell that received the new tile for animation.
                             If Formatta = Indx_Nuovo_Val Then cellaAnimata = index
                         End If
@@ -1441,7 +1441,7 @@ Public Class Form1
         End If
         ' When no new tile was matched, cellaAnimata stays 0. Element 0 is never created, so
         ' Animazione_Pbx gets Nothing and returns.
-        If Animazione_On Then Call Animazione_Pbx(Mat4x4Pict_2040(cellaAnimata))
+        If Animazione_On Then Call Animazione_Pbx(Mat4x4Pict_2048(cellaAnimata))
         Me.Refresh()
 
         ' The record check and the replay line are written only during live play, never while
@@ -1753,10 +1753,10 @@ Public Class Form1
     ''' </summary>
     Private Sub VisualizzaTest_Immagini()
         For i As Integer = 0 To 15
-            Mat4x4Pict_2040(i + 1).Image = Nothing
+            Mat4x4Pict_2048(i + 1).Image = Nothing
         Next
         For i As Integer = 0 To 15
-            Mat4x4Pict_2040(i + 1).Image = ImageList1.Images(i)
+            Mat4x4Pict_2048(i + 1).Image = ImageList1.Images(i)
         Next
     End Sub
 
@@ -1994,15 +1994,15 @@ Public Class Form1
         End If
 
     End Sub
-    Dim i As Integer
+    Dim Ultima_Posizione As Integer
     ''' <summary>
-    ''' i keeps the last position drawn, so repeated Scroll events at the same value do not redraw.
+    ''' Ultima_Posizione keeps the last position drawn, so repeated Scroll events at the same value do not redraw.
     ''' </summary>
     Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
         mosse = HScrollBar1.Value
-        If mosse <> i Then
+        If mosse <> Ultima_Posizione Then
             Scorre_Matrice(mosse, False)
-            i = mosse
+            Ultima_Posizione = mosse
         End If
     End Sub
     Private Sub Scorre_Matrice(ByVal pos As Integer, Ani As Boolean)

@@ -10,7 +10,7 @@ Public Class Holl_Of_Fame
     Public Dati_Record() As String = {"Data/Ora", "Nome", "Punteggio", "Max_Valore", "Mosse", "Tempo"}
     Private percorsofile As String = System.IO.Directory.GetCurrentDirectory & "\Risorse\Dati"
     Friend Classif_2048 As Classifica_2048
-    Friend myStremObjet_Classif As Classifica_2048
+    Friend Tabella_Classifica As Classifica_2048
     Private Sub Exxit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exxit.Click
         Me.Close()
     End Sub
@@ -45,7 +45,7 @@ Public Class Holl_Of_Fame
         Dati_Record(5) = tempo_(1).Trim()
         Dim SS_D As String = Nome_Difficoltà(LIV_DIFF)
         Classif_2048 = New Classifica_2048(Nome_Giocatore, Data_ora, SS_D)
-        myStremObjet_Classif = New Classifica_2048(Nome_Giocatore, Data_ora, SS_D)
+        Tabella_Classifica = New Classifica_2048(Nome_Giocatore, Data_ora, SS_D)
         Carica_Tabella("Classifica_" & SS_D.Trim)
         If (Nuovo_Record Or Win) And RS = False Then
             Aggiorna_Tabella_Classifica()
@@ -55,19 +55,19 @@ Public Class Holl_Of_Fame
         Me.Text = Me.Text + "  " & SS_D
     End Sub
     Private Sub Holl_Of_Fame_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        myStremObjet_Classif = Nothing
+        Tabella_Classifica = Nothing
         Classif_2048 = Nothing
         Form1.Enabled = True
     End Sub
     Public Sub Carica_Tabella(ByVal nomtab As String)
-        myStremObjet_Classif = Classif_2048
+        Tabella_Classifica = Classif_2048
         percorsofile &= "\" & nomtab & ".bin"
         If File.Exists(percorsofile) Then
             Dim stream As Stream = File.OpenRead(percorsofile)
             Dim Deserializzatore As New BinaryFormatter()
             ' A file that cannot be read leaves the new empty table loaded above.
             Try
-                myStremObjet_Classif = Deserializzatore.Deserialize(stream)
+                Tabella_Classifica = Deserializzatore.Deserialize(stream)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Finally
@@ -76,13 +76,13 @@ Public Class Holl_Of_Fame
         Else
             Dim stream As Stream = File.Create(percorsofile)
             Dim serializzatore As New BinaryFormatter()
-            serializzatore.Serialize(stream, myStremObjet_Classif)
+            serializzatore.Serialize(stream, Tabella_Classifica)
             stream.Close()
         End If
     End Sub
     Public Sub Vedi_Tabella_Classifica()
         DGV_Classifica.Rows.Clear()
-        If myStremObjet_Classif.QTED <> 0 Then
+        If Tabella_Classifica.QTED <> 0 Then
             Dim Data_Ora As String = ""
             Dim Nome As String = ""
             Dim pnt As Double
@@ -90,7 +90,7 @@ Public Class Holl_Of_Fame
             Dim nm_mose As Double
             Dim Tmp As String = ""
             Try
-                With myStremObjet_Classif
+                With Tabella_Classifica
                     For Each elem As String In .Db_Classifica2048.Keys
                         Data_Ora = .Db_Classifica2048(elem)(1)
                         Nome = .Db_Classifica2048(elem)(2)
@@ -129,27 +129,27 @@ Public Class Holl_Of_Fame
         Return Dz
     End Function
     Public Sub Aggiorna_Tabella_Classifica()
-        If myStremObjet_Classif.QTED = 0 Then
-            myStremObjet_Classif.Inizializza_DB_Classifica2048()
+        If Tabella_Classifica.QTED = 0 Then
+            Tabella_Classifica.Inizializza_DB_Classifica2048()
         End If
-        Dim idn As Integer = myStremObjet_Classif.Indx_classifica + 1
-        myStremObjet_Classif.Aggiorna_DB_Classifica(Fun_immeti_dati(idn))
-        myStremObjet_Classif.Data_Ora_Record_Aggiornamento = Data_ora
-        myStremObjet_Classif.Nome_Utente = Nome_Giocatore
+        Dim idn As Integer = Tabella_Classifica.Indx_classifica + 1
+        Tabella_Classifica.Aggiorna_DB_Classifica(Fun_immeti_dati(idn))
+        Tabella_Classifica.Data_Ora_Record_Aggiornamento = Data_ora
+        Tabella_Classifica.Nome_Utente = Nome_Giocatore
     End Sub
     Public Sub Salva_Tabella_Classifica()
-        Call Serializza_File_Tabella(myStremObjet_Classif)
+        Call Serializza_File_Tabella(Tabella_Classifica)
     End Sub
     Public Sub Resetta_Tabella_Classifica()
-        myStremObjet_Classif.Resetta_Db_Classifica()
+        Tabella_Classifica.Resetta_Db_Classifica()
     End Sub
     Friend Sub Serializza_File_Tabella(ByRef FTO As Object)
-        Dim myStremObjet_Classif As Stream = Nothing
+        Dim stream As Stream = Nothing
         Try
-            myStremObjet_Classif = IO.File.Create(percorsofile)
+            stream = IO.File.Create(percorsofile)
             Dim serializzatore As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            serializzatore.Serialize(myStremObjet_Classif, FTO)
-            myStremObjet_Classif.Close()
+            serializzatore.Serialize(stream, FTO)
+            stream.Close()
             MsgBox("Il File della Classifica è stato Salvato", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
@@ -157,9 +157,9 @@ Public Class Holl_Of_Fame
     End Sub
    
     Private Sub Eraser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Eraser.Click
-        Dim Aigda = MessageBox.Show("Vuoi cancellare la Classifica?", _
+        Dim Risposta = MessageBox.Show("Vuoi cancellare la Classifica?", _
                                     "2048+", MessageBoxButtons.YesNo)
-        If Aigda <> Windows.Forms.DialogResult.No Then
+        If Risposta <> Windows.Forms.DialogResult.No Then
             DGV_Classifica.Rows.Clear()
             Resetta_Tabella_Classifica()
             Me.Refresh()
@@ -167,9 +167,9 @@ Public Class Holl_Of_Fame
     End Sub
 
     Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
-        Dim Aigda = MessageBox.Show("Vuoi salvare il tuo Punteggio?", _
+        Dim Risposta = MessageBox.Show("Vuoi salvare il tuo Punteggio?", _
                                     "2048+", MessageBoxButtons.YesNo)
-        If Aigda <> Windows.Forms.DialogResult.No Then
+        If Risposta <> Windows.Forms.DialogResult.No Then
             Salva_Tabella_Classifica()
         End If
     End Sub
